@@ -1,0 +1,98 @@
+Imports Microsoft.Win32
+Imports System.Security
+Public Class Options
+    Inherits System.Windows.Forms.Form
+
+    Private Sub btnPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+    Private Blocking As Blocking
+    Dim Startup As startupdotnet
+    Private Sub Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Blocking = New Blocking()
+        Startup = New startupdotnet
+        Blocking.GetSavedValues()
+        ChkWindows.Checked = Blocking.WindowsStart
+        RBAllow.Checked = Blocking.AllowAll
+        ' If both saved flags are set, this later assignment wins and RBLIMIT ends up checked.
+        RBLIMIT.Checked = Blocking.AllowNone
+        ' txttime starts disabled. Setting this to True raises CheckedChanged, which enables it.
+        ' False leaves it disabled.
+        chkTime.Checked = Blocking.LimitTime
+        txttime.Text = Blocking.TimeAmount
+        chklogfailed.Checked = Blocking.LogFailed
+        chklogall.Checked = Blocking.LogAll
+        txtlog.Text = Blocking.LogLocation
+
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        ' Closes without saving. Edits since load are discarded.
+        Me.Dispose()
+    End Sub
+
+    Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
+
+        If ChkWindows.Checked = True Then Blocking.WindowsStart = True Else Blocking.WindowsStart = False
+        ' The two radio buttons are stored as separate 1/0 flags. With one button checked, exactly
+        ' one flag is 1. With neither checked, both are 0.
+        If RBLIMIT.Checked = True Then Blocking.AllowNone = 1 Else Blocking.AllowNone = 0
+        If RBAllow.Checked = True Then Blocking.AllowAll = 1 Else Blocking.AllowAll = 0
+        If chkTime.Checked = True Then Blocking.LimitTime = 1 Else Blocking.LimitTime = 0
+        If chklogfailed.Checked = True Then Blocking.LogFailed = 1 Else Blocking.LogFailed = 0
+        If chklogall.Checked = True Then Blocking.LogAll = 1 Else Blocking.LogAll = 0
+        Blocking.TimeAmount = txttime.Text
+        Blocking.LogLocation = txtlog.Text
+        Blocking.WriteOptions()
+        MsgBox("Your Settings have been updated!", MsgBoxStyle.Information, "Settings Updated")
+
+
+
+        ' Copies the just-saved values into the FindIE shared fields, so anything reading them
+        ' sees the new settings without reloading from storage.
+        FindIE.GlobalLogLocation = Blocking.LogLocation
+        FindIE.GlobalFailWrite = Blocking.LogFailed
+        FindIE.GlobalWriteTime = Blocking.LogAll
+        FindIE.GlobalAllowAll = Blocking.AllowAll
+        FindIE.GlobalAllowNone = Blocking.AllowNone
+        FindIE.GlobalAllowTime = Blocking.TimeAmount
+        ' Runs on every save, not only when the box changed.
+        If ChkWindows.Checked Then
+            Startup.LoadByRegistry()
+        Else
+            Startup.DeleteWindowKey()
+        End If
+    End Sub
+
+    Private Sub btnlog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlog.Click
+        SFD.Filter = "Text files (Log.SON)|*.SON"
+        If SFD.ShowDialog() = DialogResult.OK Then
+            txtlog.Text = SFD.FileName
+        End If
+    End Sub
+
+    Private Sub BtnViewLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnViewLog.Click
+
+        Dim frmlogs As New frmlogs
+        frmlogs.Show()
+    End Sub
+
+    Private Sub chkTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTime.CheckedChanged
+        If chkTime.Checked = True Then txttime.Enabled = True Else If chkTime.Checked = False Then txttime.Enabled = False
+    End Sub
+
+    Private Sub BtnInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnInfo.Click
+        FindIE.GlobalInfo = "Log Time"
+        Dim Frm As New frmInfo
+        Frm.Show()
+    End Sub
+
+    Private Sub btnPass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPass.Click
+        Dim FrmPassword As New FrmPassword
+        FrmPassword.Show()
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+
+    End Sub
+End Class

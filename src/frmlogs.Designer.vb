@@ -1,0 +1,124 @@
+Partial Class frmlogs
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Txtinfo As System.Windows.Forms.TextBox
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents BtnPrintLog As System.Windows.Forms.Button
+    Friend WithEvents BtnClearLog As System.Windows.Forms.Button
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmlogs))
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Txtinfo = New System.Windows.Forms.TextBox
+        Me.btnClear = New System.Windows.Forms.Button
+        Me.BtnPrintLog = New System.Windows.Forms.Button
+        Me.BtnClearLog = New System.Windows.Forms.Button
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(0, 0)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(368, 392)
+        Me.PictureBox1.TabIndex = 0
+        Me.PictureBox1.TabStop = False
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.Txtinfo)
+        Me.Panel1.Location = New System.Drawing.Point(26, 104)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(296, 200)
+        Me.Panel1.TabIndex = 1
+        '
+        'Txtinfo
+        '
+        Me.Txtinfo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Txtinfo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txtinfo.Location = New System.Drawing.Point(8, 8)
+        Me.Txtinfo.Multiline = True
+        Me.Txtinfo.Name = "Txtinfo"
+        Me.Txtinfo.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.Txtinfo.Size = New System.Drawing.Size(280, 184)
+        Me.Txtinfo.TabIndex = 3
+        Me.Txtinfo.Text = ""
+        '
+        'btnClear
+        '
+        Me.btnClear.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
+        Me.btnClear.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnClear.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnClear.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnClear.ForeColor = System.Drawing.Color.Gray
+        Me.btnClear.Location = New System.Drawing.Point(256, 312)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(64, 24)
+        Me.btnClear.TabIndex = 2
+        Me.btnClear.Text = "Close"
+        '
+        'BtnPrintLog
+        '
+        Me.BtnPrintLog.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
+        Me.BtnPrintLog.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnPrintLog.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnPrintLog.ForeColor = System.Drawing.Color.Gray
+        Me.BtnPrintLog.Location = New System.Drawing.Point(96, 312)
+        Me.BtnPrintLog.Name = "BtnPrintLog"
+        Me.BtnPrintLog.Size = New System.Drawing.Size(72, 24)
+        Me.BtnPrintLog.TabIndex = 0
+        Me.BtnPrintLog.Text = "Print Log"
+        '
+        'BtnClearLog
+        '
+        Me.BtnClearLog.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
+        Me.BtnClearLog.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnClearLog.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnClearLog.ForeColor = System.Drawing.Color.Gray
+        Me.BtnClearLog.Location = New System.Drawing.Point(176, 312)
+        Me.BtnClearLog.Name = "BtnClearLog"
+        Me.BtnClearLog.Size = New System.Drawing.Size(72, 24)
+        Me.BtnClearLog.TabIndex = 1
+        Me.BtnClearLog.Text = "Clear Log"
+        '
+        'frmlogs
+        '
+        Me.AcceptButton = Me.BtnPrintLog
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
+        Me.CancelButton = Me.btnClear
+        Me.ClientSize = New System.Drawing.Size(344, 350)
+        Me.Controls.Add(Me.BtnClearLog)
+        Me.Controls.Add(Me.BtnPrintLog)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.btnClear)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmlogs"
+        Me.Text = "SchoolMarm 1.0 - Log Files"
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

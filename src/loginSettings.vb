@@ -1,0 +1,43 @@
+Imports System.IO
+
+Public Class loginSettings
+    Dim crypto As New Encrypt
+	Public Property PasswordSetting()
+		Get
+			Return MvarPassword
+		End Get
+		Set(ByVal Value)
+			MvarPassword = CStr(Value)
+		End Set
+	End Property
+	Public MvarPassword As String
+    Public Function GetUserPassword()
+        Dim counter As Integer = 1
+        Dim j As Integer = 1
+        Dim docText As String = ""
+        Dim PO As String = ""
+        Try
+            Dim objReader As New System.IO.StreamReader(Application.StartupPath & "\PSW.SON")
+            Do Until counter = 4 Or PO <> ""
+                PO = objReader.ReadLine()
+                counter = counter + 1
+            Loop
+            MvarPassword = crypto.DecryptString(PO)
+            objReader.Close()
+        Catch ex As Exception
+        End Try
+
+    End Function
+    Public Function WriteUserPassword()
+        Dim objWriter As System.IO.StreamWriter
+        Dim encryptedString As Object = crypto.EncryptString(MvarPassword)
+        Try
+            objWriter = System.IO.File.AppendText(Application.StartupPath & "\PSW.SON")
+            objWriter.WriteLine(encryptedString)
+            objWriter.Flush()
+        Catch ex As Exception
+        Finally
+            If Not objWriter Is Nothing Then objWriter.Close()
+        End Try
+    End Function
+End Class
