@@ -32,7 +32,7 @@ Public Class loginSettings
         Dim objWriter As System.IO.StreamWriter
         Dim encryptedString As Object = crypto.EncryptString(MvarPassword)
         Try
-            objWriter = System.IO.File.AppendText(Application.StartupPath & "\PSW.SON")
+            objWriter = System.IO.File.CreateText(Application.StartupPath & "\PSW.SON")
             objWriter.WriteLine(encryptedString)
             objWriter.Flush()
         Catch ex As Exception

@@ -14,8 +14,8 @@ Public Class startupdotnet
         Dim cKey As Microsoft.Win32.RegistryKey
 
         cKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-        ' Passing True makes this throw if the value is absent.
-        cKey.DeleteValue("SchoolMarm 1.0", True)
+        ' False lets this pass when the value is absent.
+        cKey.DeleteValue("SchoolMarm 1.0", False)
     End Sub
     Public Sub KeyExists()
         Dim CKey As Microsoft.Win32.RegistryKey
