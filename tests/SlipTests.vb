@@ -1,0 +1,53 @@
+Imports Microsoft.Win32
+
+Public Class SlipTests
+    Inherits ProgramTest
+
+    Private Shared Sub SavePassword(ByVal OldPassword As String, ByVal NewPassword As String)
+        Using Passwords As New FrmPassword
+            Passwords.Show()
+            Passwords.txtOld.Text = OldPassword
+            Passwords.txtNew.Text = NewPassword
+            Passwords.txtConfirm.Text = NewPassword
+            Passwords.btntip.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AChangedPasswordIsTheOneReadBack()
+        Using Dialogs As New Answers
+            globalfirsttime = True
+            SavePassword("", "apple")
+            globalfirsttime = False
+            SavePassword("apple", "pear")
+            Using Passwords As New FrmPassword
+                Passwords.Show()
+            End Using
+            Assert.Equal("pear", GlobalPassword)
+            Assert.Equal({"box: Settings Updated", "box: Settings Updated"}, Dialogs.Seen)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptionsSaveWritesOrDeletesTheRunValueWithoutFailing()
+        Dim Run As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+        Run.DeleteValue("SchoolMarm 1.0", False)
+        Using Dialogs As New Answers, Settings As New Options
+            Settings.Show()
+            Settings.RBAllow.Checked = True
+            Settings.btnsave.PerformClick()
+            Assert.Null(Run.GetValue("SchoolMarm 1.0"))
+            Assert.Equal("True", GlobalAllowAll)
+            Settings.ChkWindows.Checked = True
+            Settings.btnsave.PerformClick()
+            Assert.NotNull(Run.GetValue("SchoolMarm 1.0"))
+            Settings.ChkWindows.Checked = False
+            Settings.btnsave.PerformClick()
+            Assert.Null(Run.GetValue("SchoolMarm 1.0"))
+            Assert.Equal(3, Dialogs.Seen.Count)
+        End Using
+        Dim Saved As New Blocking
+        Saved.GetSavedValues()
+        Assert.True(Saved.AllowAll)
+    End Sub
+End Class
