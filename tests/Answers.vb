@@ -14,7 +14,7 @@ Friend Class Answers
     Public ReadOnly Seen As New List(Of String)
     ' The button clicked on a message box.
     Public Button As String = "OK"
-    ' What is typed into the login form; a login that stays open after it is cancelled.
+    ' What is typed into the login form; a login still open after that (a wrong password) is cancelled.
     Public Password As String
     ' Called once for each other form.
     Public OnForm As Action(Of Form)
