@@ -3,12 +3,12 @@ Imports Microsoft.Win32
 Public Class SlipTests
     Inherits ProgramTest
 
-    Private Shared Sub SavePassword(ByVal OldPassword As String, ByVal NewPassword As String)
+    Private Shared Sub SavePassword(ByVal OldPassword As String, ByVal NewPassword As String, Optional ByVal Confirm As String = Nothing)
         Using Passwords As New FrmPassword
             Passwords.Show()
             Passwords.txtOld.Text = OldPassword
             Passwords.txtNew.Text = NewPassword
-            Passwords.txtConfirm.Text = NewPassword
+            Passwords.txtConfirm.Text = If(Confirm, NewPassword)
             Passwords.btntip.PerformClick()
         End Using
     End Sub
@@ -26,6 +26,21 @@ Public Class SlipTests
             Assert.Equal("pear", GlobalPassword)
             Assert.Equal({"box: Settings Updated", "box: Settings Updated"}, Dialogs.Seen)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWrongOldPasswordABlankOneOrTwoThatDifferAreRefused()
+        Call New loginSettings With {.PasswordSetting = "apple"}.WriteUserPassword()
+        globalfirsttime = False
+        Using Dialogs As New Answers
+            SavePassword("pear", "plum")
+            SavePassword("apple", "plum", "")
+            SavePassword("apple", "plum", "fig")
+            Assert.Equal({"box: Inncorrect Password", "box: Blank Password", "box: New Passwords"}, Dialogs.Seen)
+        End Using
+        Dim Saved As New loginSettings
+        Saved.GetUserPassword()
+        Assert.Equal("apple", Saved.PasswordSetting)
     End Sub
 
     <Fact>
