@@ -27,6 +27,16 @@ Public Class Blocking
         LogLocation = Values(7)
     End Sub
 
+    ' Copies the values into the FindIE shared fields that the blocking reads.
+    Public Sub CopyToGlobals()
+        FindIE.GlobalLogLocation = LogLocation
+        FindIE.GlobalFailWrite = LogFailed
+        FindIE.GlobalWriteTime = LogAll
+        FindIE.GlobalAllowAll = AllowAll
+        FindIE.GlobalAllowNone = AllowNone
+        FindIE.GlobalAllowTime = TimeAmount
+    End Sub
+
     Public Sub WriteOptions()
         Dim Values() As String = {WindowsStart, AllowAll, AllowNone, LimitTime, TimeAmount, LogFailed, LogAll, LogLocation}
         System.IO.File.WriteAllLines(OptionsFile, Values.Select(Function(Value) crypto.EncryptString(Value)))

@@ -50,12 +50,7 @@ Public Class Options
 
         ' Copies the just-saved values into the FindIE shared fields, so anything reading them
         ' sees the new settings without reloading from storage.
-        FindIE.GlobalLogLocation = Blocking.LogLocation
-        FindIE.GlobalFailWrite = Blocking.LogFailed
-        FindIE.GlobalWriteTime = Blocking.LogAll
-        FindIE.GlobalAllowAll = Blocking.AllowAll
-        FindIE.GlobalAllowNone = Blocking.AllowNone
-        FindIE.GlobalAllowTime = Blocking.TimeAmount
+        Blocking.CopyToGlobals()
         ' Runs on every save, not only when the box changed.
         If ChkWindows.Checked Then
             Startup.LoadByRegistry()

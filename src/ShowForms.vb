@@ -16,12 +16,7 @@ Module ShowForms
         End If
         Dim Blocking As New Blocking
         Blocking.GetSavedValues()
-        FindIE.GlobalLogLocation = Blocking.LogLocation
-        FindIE.GlobalFailWrite = Blocking.LogFailed
-        FindIE.GlobalWriteTime = Blocking.LogAll
-        FindIE.GlobalAllowAll = Blocking.AllowAll
-        FindIE.GlobalAllowNone = Blocking.AllowNone
-        FindIE.GlobalAllowTime = Blocking.TimeAmount
+        Blocking.CopyToGlobals()
         GlobalCurrentTime = Now
         Application.Run(New FrmMain)
     End Sub
