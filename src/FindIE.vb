@@ -19,8 +19,8 @@ Module FindIE
         'closes other IE windows
         Dim IE_Win As SHDocVw.InternetExplorer
 
-        Try
-            For Each IE_Win In IE_Wins
+        For Each IE_Win In IE_Wins
+            Try
                 If TypeOf IE_Win Is SHDocVw.InternetExplorer Then
                   ' Windows whose address contains "file:" are local files or folders and are
                   ' never closed.
@@ -28,9 +28,9 @@ Module FindIE
                     IE_Win.Quit()
                   End If
                 End If
-            Next IE_Win
-        Catch
-        End Try
+            Catch
+            End Try
+        Next IE_Win
     End Sub
     Public Sub CloseIE(ByVal StartOfAddress As String, ByVal Sitebox As ListBox)
 
@@ -41,13 +41,12 @@ Module FindIE
         counter = 0
         gotit = False
 
-        Try
-            For Each IE_Win In IE_Wins
+        For Each IE_Win In IE_Wins
+            Try
                 If TypeOf IE_Win Is SHDocVw.InternetExplorer Then
                     If InStr(1, Ie_Win.LocationURL.ToLower, LCase("File:")) <> 0 Then Continue For
                     ' The string flags are converted to Boolean and must hold "True" or "False";
-                    ' anything else throws, and the empty Catch then stops the scan of every
-                    ' remaining window.
+                    ' anything else throws, and the empty Catch then skips this window only.
                     If GlobalAllowAll = True Then
                         ' Allow-all mode: StartOfAddress is a blocked fragment, matched anywhere
                         ' in the address, ignoring case.
@@ -87,12 +86,12 @@ Module FindIE
 
                     End If
                 End If
-                ' Reset for each window so an earlier match cannot keep the next one open.
-                gotit = False
-                counter = 0
-            Next IE_Win
-        Catch
-        End Try
+            Catch
+            End Try
+            ' Reset for each window so an earlier match cannot keep the next one open.
+            gotit = False
+            counter = 0
+        Next IE_Win
     End Sub
 
 End Module

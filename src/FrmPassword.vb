@@ -54,7 +54,7 @@ Public Class FrmPassword
             Return
         End If
         UserPassword.PasswordSetting = LCase(txtConfirm.Text)
-        UserPassword.WriteUserPassword()
+        If UserPassword.WriteUserPassword() = False Then Return
         MsgBox("Your Settings have been updated!", MsgBoxStyle.Information, "Settings Updated")
         GlobalPassword = LCase(UserPassword.PasswordSetting)
         ' The old-password box is hidden only on first use, so only that case restores the layout

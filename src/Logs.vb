@@ -11,7 +11,10 @@ Public Class Logs
                 File.Create(GlobalLogLocation).Close()
                 Application.DoEvents()
             End If
+            Return True
         Catch ex As Exception
+            MsgBox("The log could not be cleared." & vbCrLf & vbCrLf & "Exception: " & ex.Message)
+            Return False
         End Try
     End Function
     Public Function ShowLogs(ByVal TextBox As TextBox)
@@ -19,8 +22,9 @@ Public Class Logs
         Dim counter As Integer = 1
         Dim PO As String = ""
         Dim docText As String = ""
+        Dim objReader As System.IO.StreamReader
         Try
-            Dim objReader As New System.IO.StreamReader(GlobalLogLocation)
+            objReader = New System.IO.StreamReader(GlobalLogLocation)
             Do While PO <> "Done"  ' cycle through till last line
                 docText = ""
                 PO = objReader.ReadLine()
@@ -32,8 +36,9 @@ Public Class Logs
                 End If
                 j = j + 1
             Loop
-            objReader.Close()
         Catch ex As Exception
+        Finally
+            If Not objReader Is Nothing Then objReader.Close()
         End Try
     End Function
 

@@ -83,6 +83,8 @@ Public Class frmlogs
             ' Reset so the next print job starts at the top of the log.
             _ch = 0
         End If
+        f.Dispose()
+        stringformat.Dispose()
 
     End Sub
     'prints the log
@@ -98,7 +100,7 @@ Public Class frmlogs
         'clears log entries
         If MsgBox("Are you sure you want to clear the website log?", vbYesNo, "Clearing Logs") = vbYes Then
             ' Runs only after Yes; the box is emptied to match the cleared log.
-            Logs.ClearLog()
+            If Logs.ClearLog() = False Then Return
             Txtinfo.Text = ""
         End If
     End Sub

@@ -16,15 +16,17 @@ Public Class loginSettings
         Dim j As Integer = 1
         Dim docText As String = ""
         Dim PO As String = ""
+        Dim objReader As System.IO.StreamReader
         Try
-            Dim objReader As New System.IO.StreamReader(Application.StartupPath & "\PSW.SON")
+            objReader = New System.IO.StreamReader(Application.StartupPath & "\PSW.SON")
             Do Until counter = 4 Or PO <> ""
                 PO = objReader.ReadLine()
                 counter = counter + 1
             Loop
             MvarPassword = crypto.DecryptString(PO)
-            objReader.Close()
         Catch ex As Exception
+        Finally
+            If Not objReader Is Nothing Then objReader.Close()
         End Try
 
     End Function
@@ -35,7 +37,10 @@ Public Class loginSettings
             objWriter = System.IO.File.CreateText(Application.StartupPath & "\PSW.SON")
             objWriter.WriteLine(encryptedString)
             objWriter.Flush()
+            Return True
         Catch ex As Exception
+            MsgBox("The password could not be saved." & vbCrLf & vbCrLf & "Exception: " & ex.Message)
+            Return False
         Finally
             If Not objWriter Is Nothing Then objWriter.Close()
         End Try

@@ -9,6 +9,7 @@ Public Class startupdotnet
         ' The Run key under the current user starts the program only at this user's logon.
         cKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
         cKey.SetValue("SchoolMarm 1.0", cPGM)
+        cKey.Close()
     End Sub
     Public Sub DeleteWindowKey()
         Dim cKey As Microsoft.Win32.RegistryKey
@@ -16,11 +17,13 @@ Public Class startupdotnet
         cKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
         ' False lets this pass when the value is absent.
         cKey.DeleteValue("SchoolMarm 1.0", False)
+        cKey.Close()
     End Sub
     Public Sub KeyExists()
         Dim CKey As Microsoft.Win32.RegistryKey
 
         cKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        If Not CKey Is Nothing Then CKey.Close()
 
     End Sub
 End Class

@@ -101,4 +101,11 @@ Public MustInherit Class ProgramTest
         Call New Logs().ShowLogs(Box)
         Return Box.Text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
+
+    ' Reads the program's Run value through a key of its own, as another process would see it.
+    Protected Shared Function RunValue() As Object
+        Using Run As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+            Return Run.GetValue("SchoolMarm 1.0")
+        End Using
+    End Function
 End Class

@@ -64,12 +64,12 @@ Public Class PartsTests
 
     <Fact>
     Public Sub StartupAddsAndDeletesTheRunValue()
-        Dim Run As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
         Dim Startup As New startupdotnet
         Startup.LoadByRegistry()
-        Assert.Equal(Application.StartupPath & "\Schoolmarm.exe", Run.GetValue("SchoolMarm 1.0"))
+        Assert.Equal(Application.StartupPath & "\Schoolmarm.exe", RunValue())
         Startup.DeleteWindowKey()
-        Assert.Null(Run.GetValue("SchoolMarm 1.0"))
+        Assert.Null(RunValue())
         Startup.DeleteWindowKey()
     End Sub
 End Class

@@ -45,20 +45,21 @@ Public Class SlipTests
 
     <Fact>
     Public Sub OptionsSaveWritesOrDeletesTheRunValueWithoutFailing()
-        Dim Run As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-        Run.DeleteValue("SchoolMarm 1.0", False)
+        Using Run As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+            Run.DeleteValue("SchoolMarm 1.0", False)
+        End Using
         Using Dialogs As New Answers, Settings As New Options
             Settings.Show()
             Settings.RBAllow.Checked = True
             Settings.btnsave.PerformClick()
-            Assert.Null(Run.GetValue("SchoolMarm 1.0"))
+            Assert.Null(RunValue())
             Assert.Equal("True", GlobalAllowAll)
             Settings.ChkWindows.Checked = True
             Settings.btnsave.PerformClick()
-            Assert.NotNull(Run.GetValue("SchoolMarm 1.0"))
+            Assert.NotNull(RunValue())
             Settings.ChkWindows.Checked = False
             Settings.btnsave.PerformClick()
-            Assert.Null(Run.GetValue("SchoolMarm 1.0"))
+            Assert.Null(RunValue())
             Assert.Equal(3, Dialogs.Seen.Count)
         End Using
         Dim Saved As New Blocking
