@@ -1,9 +1,9 @@
 Partial Class FrmPassword
     Inherits System.Windows.Forms.Form
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents btntip As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents txtNew As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -32,7 +32,7 @@ Partial Class FrmPassword
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FrmPassword))
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
-        Me.btntip = New System.Windows.Forms.Button
+        Me.btnSave = New System.Windows.Forms.Button
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.lblstart = New System.Windows.Forms.Label
         Me.lblold = New System.Windows.Forms.Label
@@ -41,7 +41,7 @@ Partial Class FrmPassword
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.txtNew = New System.Windows.Forms.TextBox
-        Me.btnClear = New System.Windows.Forms.Button
+        Me.btnCancel = New System.Windows.Forms.Button
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -55,17 +55,17 @@ Partial Class FrmPassword
         Me.PictureBox1.TabIndex = 0
         Me.PictureBox1.TabStop = False
         '
-        'btntip
+        'btnSave
         '
-        Me.btntip.BackColor = System.Drawing.Color.FromArgb(CType(236, Byte), CType(236, Byte), CType(236, Byte))
-        Me.btntip.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btntip.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btntip.ForeColor = System.Drawing.Color.Gray
-        Me.btntip.Location = New System.Drawing.Point(152, 320)
-        Me.btntip.Name = "btntip"
-        Me.btntip.Size = New System.Drawing.Size(104, 24)
-        Me.btntip.TabIndex = 3
-        Me.btntip.Text = "&Save Password"
+        Me.btnSave.BackColor = System.Drawing.Color.FromArgb(CType(236, Byte), CType(236, Byte), CType(236, Byte))
+        Me.btnSave.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnSave.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSave.ForeColor = System.Drawing.Color.Gray
+        Me.btnSave.Location = New System.Drawing.Point(152, 320)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(104, 24)
+        Me.btnSave.TabIndex = 3
+        Me.btnSave.Text = "&Save Password"
         '
         'Panel1
         '
@@ -152,18 +152,18 @@ Partial Class FrmPassword
         Me.txtNew.TabIndex = 1
         Me.txtNew.Text = ""
         '
-        'btnClear
+        'btnCancel
         '
-        Me.btnClear.BackColor = System.Drawing.Color.FromArgb(CType(236, Byte), CType(236, Byte), CType(236, Byte))
-        Me.btnClear.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnClear.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnClear.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnClear.ForeColor = System.Drawing.Color.Gray
-        Me.btnClear.Location = New System.Drawing.Point(264, 320)
-        Me.btnClear.Name = "btnClear"
-        Me.btnClear.Size = New System.Drawing.Size(64, 24)
-        Me.btnClear.TabIndex = 4
-        Me.btnClear.Text = "Cancel"
+        Me.btnCancel.BackColor = System.Drawing.Color.FromArgb(CType(236, Byte), CType(236, Byte), CType(236, Byte))
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnCancel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnCancel.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCancel.ForeColor = System.Drawing.Color.Gray
+        Me.btnCancel.Location = New System.Drawing.Point(264, 320)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(64, 24)
+        Me.btnCancel.TabIndex = 4
+        Me.btnCancel.Text = "Cancel"
         '
         'ErrorProvider1
         '
@@ -171,13 +171,13 @@ Partial Class FrmPassword
         '
         'FrmPassword
         '
-        Me.AcceptButton = Me.btntip
+        Me.AcceptButton = Me.btnSave
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.CancelButton = Me.btnClear
+        Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(362, 370)
-        Me.Controls.Add(Me.btntip)
+        Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.btnClear)
+        Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.PictureBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

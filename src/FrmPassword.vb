@@ -12,7 +12,7 @@ Public Class FrmPassword
 
     End Sub
 
-    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ' With no password saved yet, cancelling offers to exit the whole application rather than
         ' just closing this form.
         If GlobalPassword = "" Then
@@ -26,7 +26,7 @@ Public Class FrmPassword
         End If
     End Sub
 
-    Private Sub btntip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntip.Click
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' This warning does not stop the save; the blank and match checks below reject an empty
         ' new password.
         If globalfirsttime = True Then

@@ -20,14 +20,14 @@ Partial Class frmInfo
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Txtinfo As System.Windows.Forms.TextBox
-    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents btntip As System.Windows.Forms.Button
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmInfo))
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.Txtinfo = New System.Windows.Forms.TextBox
-        Me.btnClear = New System.Windows.Forms.Button
+        Me.btnClose = New System.Windows.Forms.Button
         Me.btntip = New System.Windows.Forms.Button
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -63,18 +63,18 @@ Partial Class frmInfo
         "www.freegames.com, it would be better to type in freegames instead of the entire" & _
         " URL."
         '
-        'btnClear
+        'btnClose
         '
-        Me.btnClear.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
-        Me.btnClear.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnClear.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnClear.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnClear.ForeColor = System.Drawing.Color.Gray
-        Me.btnClear.Location = New System.Drawing.Point(256, 312)
-        Me.btnClear.Name = "btnClear"
-        Me.btnClear.Size = New System.Drawing.Size(64, 24)
-        Me.btnClear.TabIndex = 1
-        Me.btnClear.Text = "Close"
+        Me.btnClose.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
+        Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnClose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnClose.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnClose.ForeColor = System.Drawing.Color.Gray
+        Me.btnClose.Location = New System.Drawing.Point(256, 312)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(64, 24)
+        Me.btnClose.TabIndex = 1
+        Me.btnClose.Text = "Close"
         '
         'btntip
         '
@@ -93,11 +93,11 @@ Partial Class frmInfo
         Me.AcceptButton = Me.btntip
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
-        Me.CancelButton = Me.btnClear
+        Me.CancelButton = Me.btnClose
         Me.ClientSize = New System.Drawing.Size(344, 350)
         Me.Controls.Add(Me.btntip)
         Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.btnClear)
+        Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.PictureBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

@@ -11,8 +11,8 @@ Public Class frmInfo
 
     End Sub
 
-    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        ' btnClear is also the form's CancelButton, so pressing Esc runs this handler as well.
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        ' btnClose is also the form's CancelButton, so pressing Esc runs this handler as well.
         Me.Dispose()
     End Sub
 

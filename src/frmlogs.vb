@@ -14,7 +14,7 @@ Public Class frmlogs
 
     Private WithEvents pdoc As New System.Drawing.Printing.PrintDocument
 
-    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Dispose()
     End Sub
 
@@ -22,7 +22,7 @@ Public Class frmlogs
 
     End Sub
     Private Logs As Logs
-    Private Sub frmInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmlogs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Txtinfo.Focus()
         ' ShowLogs fills Txtinfo, and BtnClearLog_Click relies on Logs being set here.
         Logs = New Logs

@@ -23,7 +23,7 @@ Partial Class login
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents btnlogin As System.Windows.Forms.Button
     Friend WithEvents txtlogin As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(login))
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
@@ -32,7 +32,7 @@ Partial Class login
         Me.PictureBox2 = New System.Windows.Forms.PictureBox
         Me.btnlogin = New System.Windows.Forms.Button
         Me.txtlogin = New System.Windows.Forms.TextBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnCancel = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'PictureBox1
@@ -90,26 +90,26 @@ Partial Class login
         Me.txtlogin.TabIndex = 0
         Me.txtlogin.Text = ""
         '
-        'Button1
+        'btnCancel
         '
-        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
-        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.Gray
-        Me.Button1.Location = New System.Drawing.Point(120, 176)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(80, 24)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "&Cancel"
+        Me.btnCancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(236, Byte), Integer))
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnCancel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnCancel.Font = New System.Drawing.Font("Sylfaen", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCancel.ForeColor = System.Drawing.Color.Gray
+        Me.btnCancel.Location = New System.Drawing.Point(120, 176)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(80, 24)
+        Me.btnCancel.TabIndex = 2
+        Me.btnCancel.Text = "&Cancel"
         '
         'login
         '
         Me.AcceptButton = Me.btnlogin
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.CancelButton = Me.Button1
+        Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(216, 214)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnlogin)
         Me.Controls.Add(Me.txtlogin)
         Me.Controls.Add(Me.PictureBox2)

@@ -31,7 +31,7 @@ Friend Class Answers
         For Each Frm As Form In If(Boxes.Any(), Boxes, Open)
             Dim Target As Form = Frm
             If Not Handled.Add(Frm) Then
-                If TypeOf Frm Is login Then Frm.BeginInvoke(New Action(AddressOf CType(Target, login).Button1.PerformClick))
+                If TypeOf Frm Is login Then Frm.BeginInvoke(New Action(AddressOf CType(Target, login).btnCancel.PerformClick))
             ElseIf Boxes.Contains(Frm) Then
                 Seen.Add(If(TypeOf Frm Is ThreadExceptionDialog, "error: ", "box: ") & Frm.Text)
                 Dim Answer As Button = Frm.Controls.OfType(Of Button)().FirstOrDefault(Function(Btn) Btn.Text.Replace("&", "") = Button)

@@ -104,7 +104,7 @@ Public Class MainWindowTests
         Main.BtnInfo.PerformClick()
         Dim Info As frmInfo = Application.OpenForms.OfType(Of frmInfo)().Single()
         Assert.StartsWith("When searching for a website", Info.Txtinfo.Text)
-        Info.btnClear.PerformClick()
+        Info.btnClose.PerformClick()
         OpenOptions().BtnInfo.PerformClick()
         Info = Application.OpenForms.OfType(Of frmInfo)().Single()
         Assert.StartsWith("When using the allow by time limit", Info.Txtinfo.Text)

@@ -9,7 +9,7 @@ Public Class SlipTests
             Passwords.txtOld.Text = OldPassword
             Passwords.txtNew.Text = NewPassword
             Passwords.txtConfirm.Text = If(Confirm, NewPassword)
-            Passwords.btntip.PerformClick()
+            Passwords.btnSave.PerformClick()
         End Using
     End Sub
 

@@ -6,7 +6,7 @@ Public Class StartTests
             Dim Passwords As FrmPassword = Frm
             Passwords.txtNew.Text = "apple"
             Passwords.txtConfirm.Text = "apple"
-            Passwords.btntip.PerformClick()
+            Passwords.btnSave.PerformClick()
         ElseIf TypeOf Frm Is FrmMain Then
             Frm.Close()
         End If
@@ -40,7 +40,7 @@ Public Class StartTests
     <Fact>
     Public Sub CancellingTheFirstPasswordEndsTheProgram()
         GlobalPassword = ""
-        Using Dialogs As New Answers With {.Button = "Yes", .OnForm = Sub(Frm) CType(Frm, FrmPassword).btnClear.PerformClick()}
+        Using Dialogs As New Answers With {.Button = "Yes", .OnForm = Sub(Frm) CType(Frm, FrmPassword).btnCancel.PerformClick()}
             ShowForms.main()
             Assert.Equal({"FrmPassword", "box: Cancel Password?"}, Dialogs.Seen)
         End Using
