@@ -24,7 +24,7 @@ Module FindIE
                 If TypeOf IE_Win Is SHDocVw.InternetExplorer Then
                   ' Windows whose address contains "file:" are local files or folders and are
                   ' never closed.
-                  If InStr(1, Ie_Win.LocationURL.ToLower, LCase("File:")) = 0 Then
+                  If InStr(1, IE_Win.LocationURL.ToLower, "file:") = 0 Then
                     IE_Win.Quit()
                   End If
                 End If
@@ -44,19 +44,19 @@ Module FindIE
         For Each IE_Win In IE_Wins
             Try
                 If TypeOf IE_Win Is SHDocVw.InternetExplorer Then
-                    If InStr(1, Ie_Win.LocationURL.ToLower, LCase("File:")) <> 0 Then Continue For
+                    If InStr(1, IE_Win.LocationURL.ToLower, "file:") <> 0 Then Continue For
                     ' The string flags are converted to Boolean and must hold "True" or "False";
                     ' anything else throws, and the empty Catch then skips this window only.
                     If GlobalAllowAll = True Then
                         ' Allow-all mode: StartOfAddress is a blocked fragment, matched anywhere
                         ' in the address, ignoring case.
-                        If InStr(1, Ie_Win.LocationURL.ToLower, StartOfAddress.ToLower()) <> 0 Then
+                        If InStr(1, IE_Win.LocationURL.ToLower, StartOfAddress.ToLower()) <> 0 Then
                             ' closed window, write to failure log
                             If GlobalFailWrite = True Then
                                 If GlobalWriteTime = True Then
-                                    logs.WriteFailtoLog("Website: " & Ie_Win.LocationURL, "" & "Time:" & Now())
+                                    logs.WriteFailtoLog("Website: " & IE_Win.LocationURL, "Time:" & Now())
                                 Else
-                                    logs.WriteFailtoLog("Website: " & Ie_Win.LocationURL, "")
+                                    logs.WriteFailtoLog("Website: " & IE_Win.LocationURL, "")
                                 End If
                             End If
                             IE_Win.Quit()
@@ -67,7 +67,7 @@ Module FindIE
                     ' entries must be lowercase to match.
                     If GlobalAllowNone = True Then
                         Do While counter <> Sitebox.Items.Count()
-                            If InStr(1, Ie_Win.LocationURL.ToLower, Sitebox.Items.Item(counter)) <> 0 Then
+                            If InStr(1, IE_Win.LocationURL.ToLower, Sitebox.Items.Item(counter)) <> 0 Then
                                 gotit = True
                             End If
                             counter = counter + 1
@@ -76,9 +76,9 @@ Module FindIE
                             ' closed window, write to failure log
                             If GlobalFailWrite = True Then
                                 If GlobalWriteTime = True Then
-                                    logs.WriteFailtoLog("Website: " & Ie_Win.LocationURL, "" & "Time:" & Now())
+                                    logs.WriteFailtoLog("Website: " & IE_Win.LocationURL, "Time:" & Now())
                                 Else
-                                    logs.WriteFailtoLog("Website: " & Ie_Win.LocationURL, "")
+                                    logs.WriteFailtoLog("Website: " & IE_Win.LocationURL, "")
                                 End If
                             End If
                             IE_Win.Quit()

@@ -34,13 +34,13 @@ Public Class Options
     Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
 
         If ChkWindows.Checked = True Then Blocking.WindowsStart = True Else Blocking.WindowsStart = False
-        ' The two radio buttons are stored as separate 1/0 flags. With one button checked, exactly
-        ' one flag is 1. With neither checked, both are 0.
-        If RBLIMIT.Checked = True Then Blocking.AllowNone = 1 Else Blocking.AllowNone = 0
-        If RBAllow.Checked = True Then Blocking.AllowAll = 1 Else Blocking.AllowAll = 0
-        If chkTime.Checked = True Then Blocking.LimitTime = 1 Else Blocking.LimitTime = 0
-        If chklogfailed.Checked = True Then Blocking.LogFailed = 1 Else Blocking.LogFailed = 0
-        If chklogall.Checked = True Then Blocking.LogAll = 1 Else Blocking.LogAll = 0
+        ' The two radio buttons are stored as separate flags. With one button checked, exactly
+        ' one flag is True. With neither checked, both are False.
+        If RBLIMIT.Checked = True Then Blocking.AllowNone = True Else Blocking.AllowNone = False
+        If RBAllow.Checked = True Then Blocking.AllowAll = True Else Blocking.AllowAll = False
+        If chkTime.Checked = True Then Blocking.LimitTime = True Else Blocking.LimitTime = False
+        If chklogfailed.Checked = True Then Blocking.LogFailed = True Else Blocking.LogFailed = False
+        If chklogall.Checked = True Then Blocking.LogAll = True Else Blocking.LogAll = False
         Blocking.TimeAmount = txttime.Text
         Blocking.LogLocation = txtlog.Text
         Blocking.WriteOptions()

@@ -43,7 +43,7 @@ Public Class frmlogs
         ' where the next page starts in s.
         Static _ch As Integer
         Dim f As New Font("Microsoft Sans Serif", 9)
-        Dim s As String = "SchoolMarm 1.0 Website Log:" & Chr(13) & Chr(10) & "Log Created: " & Now & Chr(13) & Chr(10) & Chr(13) & Chr(10) & Txtinfo.Text
+        Dim s As String = "SchoolMarm 1.0 Website Log:" & vbCrLf & "Log Created: " & Now & vbCrLf & vbCrLf & Txtinfo.Text
         'with page to leave margins
         Dim height As Integer
         Dim width As Integer

@@ -20,7 +20,7 @@ Public Class login
             GlobalLogin = True
             Me.Dispose()
         Else
-            MsgBox("Your Login information is incorrect, Please try again.", 64, "Login Error")
+            MsgBox("Your Login information is incorrect, Please try again.", MsgBoxStyle.Information, "Login Error")
         End If
     End Sub
 

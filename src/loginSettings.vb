@@ -32,7 +32,7 @@ Public Class loginSettings
     End Function
     Public Function WriteUserPassword()
         Dim objWriter As System.IO.StreamWriter
-        Dim encryptedString As Object = crypto.EncryptString(MvarPassword)
+        Dim encryptedString As String = crypto.EncryptString(MvarPassword)
         Try
             objWriter = System.IO.File.CreateText(Application.StartupPath & "\PSW.SON")
             objWriter.WriteLine(encryptedString)

@@ -20,10 +20,10 @@ Public Class startupdotnet
         cKey.Close()
     End Sub
     Public Sub KeyExists()
-        Dim CKey As Microsoft.Win32.RegistryKey
+        Dim cKey As Microsoft.Win32.RegistryKey
 
         cKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-        If Not CKey Is Nothing Then CKey.Close()
+        If Not cKey Is Nothing Then cKey.Close()
 
     End Sub
 End Class
