@@ -18,8 +18,6 @@ Public Class Logs
         End Try
     End Function
     Public Function ShowLogs(ByVal TextBox As TextBox)
-        Dim j As Integer = 1
-        Dim counter As Integer = 1
         Dim PO As String = ""
         Dim docText As String = ""
         Dim objReader As System.IO.StreamReader
@@ -34,7 +32,6 @@ Public Class Logs
                 Else
                     PO = "Done"
                 End If
-                j = j + 1
             Loop
         Catch ex As Exception
         Finally

@@ -63,17 +63,15 @@ Public Class frmlogs
             height = width
             width = temp
         End If
-        ' lines per page
-        Dim numchar As Integer = CInt(height / f.Height)
-        Dim drawfont As RectangleF = New RectangleF(leftmargin, topmargin, width, height)
+        Dim PrintArea As RectangleF = New RectangleF(leftmargin, topmargin, width, height)
         ' format for printing
         Dim stringformat As New StringFormat(StringFormatFlags.LineLimit)
-        Dim PCL As Integer, LC As Integer
-        ' LineLimit keeps half-visible lines out, so PCL matches what DrawString shows; Mid is
-        ' 1-based, hence _ch + 1.
-        e.Graphics.MeasureString(Mid(s, _ch + 1), f, New SizeF(width, height), stringformat, PCL, LC)
-        e.Graphics.DrawString(Mid(s, _ch + 1), f, Brushes.Black, drawfont, stringformat)
-        _ch += PCL
+        Dim CharactersFitted As Integer, LinesFilled As Integer
+        ' LineLimit keeps half-visible lines out, so CharactersFitted matches what DrawString
+        ' shows; Mid is 1-based, hence _ch + 1.
+        e.Graphics.MeasureString(Mid(s, _ch + 1), f, New SizeF(width, height), stringformat, CharactersFitted, LinesFilled)
+        e.Graphics.DrawString(Mid(s, _ch + 1), f, Brushes.Black, PrintArea, stringformat)
+        _ch += CharactersFitted
         ' With 5000 characters and 3200 fitting on page one, _ch becomes 3200 and page two starts
         ' at character 3201.
         If _ch < Len(s) Then

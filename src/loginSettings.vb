@@ -13,8 +13,6 @@ Public Class loginSettings
 	Public MvarPassword As String
     Public Function GetUserPassword()
         Dim counter As Integer = 1
-        Dim j As Integer = 1
-        Dim docText As String = ""
         Dim PO As String = ""
         Dim objReader As System.IO.StreamReader
         Try
