@@ -72,7 +72,7 @@ Public Class FrmMain
     Private Sub TmrBlock_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrBlock.Tick
         ' Read at each tick, so that what Options saves counts without a restart.
         Blocking.GetSavedValues()
-        If Blocking.LimitTime AndAlso Now >= CDate(GlobalCurrentTime).AddMinutes(Val(GlobalAllowTime)) Then GlobalTimeExpired = True
+        If Blocking.LimitTime AndAlso Now >= CDate(GlobalCurrentTime).AddMinutes(Val(Blocking.TimeAmount)) Then GlobalTimeExpired = True
         If GlobalTimeExpired = "True" Then
             FindIE.Closeall()
         ElseIf GlobalAllowAll = True Then

@@ -97,6 +97,11 @@ Public Class MainWindowTests
         Windows("http://school.edu/")
         Answers.Tick(Main)
         Assert.Equal({"http://school.edu/"}, OpenWindows())
+        Call New Blocking With {.LimitTime = True, .TimeAmount = "5"}.WriteOptions()
+        GlobalAllowTime = ""
+        GlobalCurrentTime = Now
+        Answers.Tick(Main)
+        Assert.Equal({"http://school.edu/"}, OpenWindows())
     End Sub
 
     <Fact>
