@@ -85,7 +85,6 @@ Public Class MainWindowTests
     Public Sub TheTimeLimitClosesEveryWindowUntilThePasswordOpensOptions()
         Add("school.edu")
         GlobalAllowNone = True
-        GlobalAllowTime = "30"
         GlobalCurrentTime = Now.AddMinutes(-31)
         Windows("http://school.edu/")
         Answers.Tick(Main)
